@@ -1,0 +1,15 @@
+<Serializable()> _
+Public Class Bouclier
+    Inherits BaseModule
+    'adds a certain value to the ship's shield
+    Public BonusShield As Integer
+    
+    Public Sub New(idd As Integer, Name As String, En As Integer, Space As Integer, PV As Integer)
+        id = idd
+        Nom = Name
+        EnergyCost = En
+        SpaceCost = Space
+        PVCost = PV
+    End Sub
+    
+End Class
