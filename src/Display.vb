@@ -1,0 +1,3 @@
+Public Class Display
+
+End Class

@@ -1,0 +1,31 @@
+''' <summary>
+''' Reaches the program's default form instances and clicks its buttons as a user does.
+''' </summary>
+Module Ui
+
+    Function App() As WindowsApplication1.My.MyProject.MyForms
+        Return WindowsApplication1.My.MyProject.Forms
+    End Function
+
+    ''' <summary>
+    ''' Clicks the button; each modal form it opens (message box, file dialog) is handed to
+    ''' onModal, or closed. Returns how many modal forms opened.
+    ''' </summary>
+    Function Click(ByVal button As Button, Optional ByVal onModal As Action(Of Form) = Nothing) As Integer
+        Dim seen As New List(Of Form)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not seen.Contains(x)).ToList()
+                                       seen.Add(f)
+                                       If onModal Is Nothing Then f.Close() Else onModal(f)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            button.PerformClick()
+        Finally
+            timer.Dispose()
+        End Try
+        Return seen.Count
+    End Function
+End Module
