@@ -35,6 +35,8 @@ Partial Class Display
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.SuspendLayout()
         '
         'Label1
@@ -142,11 +144,21 @@ Partial Class Display
         Me.ListBox1.Size = New System.Drawing.Size(1100, 580)
         Me.ListBox1.TabIndex = 12
         '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(12, 600)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(524, 58)
+        Me.Button1.TabIndex = 13
+        Me.Button1.Text = "Sauvegarder le plan"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
         'Display
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(240.0!, 240.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.ClientSize = New System.Drawing.Size(1672, 604)
+        Me.ClientSize = New System.Drawing.Size(1672, 670)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label11)
@@ -179,4 +191,6 @@ Partial Class Display
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
 End Class

@@ -28,4 +28,19 @@ Module Ui
         End Try
         Return seen.Count
     End Function
+
+    ''' <summary>
+    ''' For Click: answers a file dialog with this path and accepts it; closes a message box.
+    ''' </summary>
+    Function AnswerFileDialog(ByVal path As String) As Action(Of Form)
+        Return Sub(modal)
+                   Dim fileName = modal.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If fileName Is Nothing Then
+                       modal.Close()
+                   Else
+                       fileName.Text = path
+                       CType(modal.AcceptButton, Button).PerformClick()
+                   End If
+               End Sub
+    End Function
 End Module
