@@ -8,8 +8,6 @@ Partial Public Class Form1
         QteArcheotech = BonusModuleArcheotech.Value
         QteXeno = BonusModuleXeno.Value
 
-        Ship.NoArmoredProue = NoArmoredProw.Checked
-
         Ship.Vitesse = 0
         Ship.Detection = 0
         Ship.Blindage = 0
@@ -29,6 +27,7 @@ Partial Public Class Form1
         ' The fields below are set on this fresh instance, not on the one replaced.
         Ship = New Ship
 
+        Ship.NoArmoredProue = NoArmoredProw.Checked
         Ship.CannotEquipBlindage = False
         Ship.CanUseBouclierFromCruiser = False
         Ship.CannotEquipCoque = False

@@ -30,6 +30,7 @@ Partial Public Class Form1
                 Dim newTchic As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
                 newTchic.Position = "Proue"
                 Ship.Proue.item_list.Add(newTchic)
+                AddedModuleImpact(newTchic)
             Else
                 Exit While
             End If
@@ -48,6 +49,7 @@ Partial Public Class Form1
                 Dim newTchic1 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
                 newTchic1.Position = "Dorsal"
                 Ship.Dorsal.item_list.Add(newTchic1)
+                AddedModuleImpact(newTchic1)
             Else
                 Exit While
             End If
@@ -66,6 +68,7 @@ Partial Public Class Form1
                 Dim newTchic2 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
                 newTchic2.Position = "Babord"
                 Ship.Babord.item_list.Add(newTchic2)
+                AddedModuleImpact(newTchic2)
             Else
                 Exit While
             End If
@@ -86,6 +89,7 @@ Partial Public Class Form1
                 Dim newTchic3 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
                 newTchic3.Position = "Tribord"
                 Ship.Tribord.item_list.Add(newTchic3)
+                AddedModuleImpact(newTchic3)
             Else
                 Exit While
             End If
@@ -104,6 +108,7 @@ Partial Public Class Form1
                 Dim newTchic4 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
                 newTchic4.Position = "Carène"
                 Ship.Carene.item_list.Add(newTchic4)
+                AddedModuleImpact(newTchic4)
             Else
                 Exit While
             End If

@@ -170,6 +170,7 @@ Public Class Torpedo_Manager
         RemainingTorpDMG = Int32.Parse(AimedTorp.Split(" ")(1).Split("x")(1)) - AffectedTorp
         If RemainingTorpDMG <= 0 Then
             WeaponUtility.ListBox2.Items.Add(WhenAim.Hour & ":" & WhenAim.Minute & ": Torpilles détruites avant impact")
+            Me.ListBox1.Items.RemoveAt(Me.ListBox1.SelectedIndex)
             Exit Sub
         End If
         ' Split(" ")(3) is "Head(Guidance", the text before the bonus's space.

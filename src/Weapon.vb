@@ -77,8 +77,8 @@ Public Class Weapon
     End Function
     
     ''' <summary>
-    ''' The copy keeps the id, costs, placement flags and stats. It does not keep the BaseModule
-    ''' flags such as isArcheotech, nor DetailedData or Position.
+    ''' The copy keeps the id, costs, placement flags, landing-bay flag and stats. It does not keep
+    ''' the other BaseModule flags such as isArcheotech, nor DetailedData or Position.
     ''' </summary>
     Public Function getClone()
         Dim Copies As New Weapon(Me.id, Me.Nom, Me.EnergyCost, Me.SpaceCost, Me.PVCost)
@@ -88,6 +88,7 @@ Public Class Weapon
         Copies.IsLanceSid = Me.IsLanceSid
         Copies.isNovaCannon = Me.isNovaCannon
         Copies.isTorpTube = Me.isTorpTube
+        Copies.isLandingBay = Me.isLandingBay
         Copies.Strength = Me.Strength
         Copies.FirePower = Me.FirePower
         Copies.CriticRating = Me.CriticRating

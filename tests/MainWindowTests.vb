@@ -5,6 +5,10 @@ Public Class MainWindowTests
         Return App.Form1
     End Function
 
+    Private Shared Function Weapons(ByVal ship As WindowsApplication1.Ship) As IEnumerable(Of WindowsApplication1.Weapon)
+        Return {ship.Proue.item_list, ship.Dorsal.item_list, ship.Babord.item_list, ship.Tribord.item_list, ship.Carene.item_list}.SelectMany(Function(l) l.Cast(Of WindowsApplication1.Weapon)())
+    End Function
+
     <Fact>
     Sub StartChecksTransportAndRandomTraits()
         App.Form1 = Nothing
@@ -48,9 +52,7 @@ Public Class MainWindowTests
         classes.Add(Tuple.Create(f.BattleCruiserClass, True, {30, 31, 32, 33}))
         classes.Add(Tuple.Create(f.GrandCruiserClass, True, {34, 35, 36}))
         For Each c In classes
-            c.Item1.Checked = True
-            f.BfK.Checked = c.Item2
-            Click(f.CreateNewShip)
+            Generate(Function(x) c.Item1, c.Item2)
             Dim ship = f.Ship
             Assert.Contains(CInt(ship.ModeleCoque), c.Item3)
             Dim d = App.Display
@@ -61,6 +63,7 @@ Public Class MainWindowTests
             Assert.Equal("Qualité d'équipe : " & (20 + ship.EquipageQuality * 10), d.Label12.Text)
             Assert.Contains(ship.ShipGenerator_Plasma, d.ListBox1.Items.Cast(Of Object)())
             Assert.Contains(ship.ShipDetector, d.ListBox1.Items.Cast(Of Object)())
+            Assert.Equal(Weapons(ship).Count(), App.WeaponUtility.ListBox1.Items.Count)
             Assert.True(App.WeaponUtility.Visible)
         Next
     End Sub
@@ -68,14 +71,94 @@ Public Class MainWindowTests
     <Fact>
     Sub BattleCruiserWithoutBfKIsRefused()
         Dim f = ShownForm1()
-        Dim before = f.Ship
         f.BattleCruiserClass.Checked = True
         f.BfK.Checked = False
         App.Display.Hide()
         Assert.Equal(1, Click(f.CreateNewShip))
         Assert.False(App.Display.Visible)
         Assert.Null(f.Ship.ShipGenerator_Plasma.Nom)
-        f.TransportClass.Checked = True
+    End Sub
+
+    <Fact>
+    Sub RolledTraitsAreCheckedAndChosenOnesKept()
+        Dim f = ShownForm1()
+        f.Es0.Checked = True
+        f.Hp8.Checked = True
+        Generate(Function(x) x.FrigateClass)
+        Assert.False(f.Es0.Checked)
+        Assert.Single(f.GroupBox2.Controls.OfType(Of RadioButton)().Where(Function(r) r.Checked))
+        Assert.True(f.Hp8.Checked)
+        f.Hp0.Checked = True
+    End Sub
+
+    <Fact>
+    Sub SpaceLeftIsHullSpaceLessEveryComponent()
+        Dim f = Generate(Function(x) x.FrigateClass)
+        Dim hullSpace = If(f.Ship.ModeleCoque = 7, 40, 42)
+        Dim spent = App.Display.ListBox1.Items.Cast(Of WindowsApplication1.BaseModule)().Sum(Function(m) m.SpaceCost)
+        Assert.Equal(hullSpace, spent + f.Ship.Espace)
+    End Sub
+
+    <Fact>
+    Sub ProwParameterAndMountCapacityRuleTheWeapons()
+        Dim f = ShownForm1()
+        f.ProueTubeOnly.Checked = True
+        Generate(Function(x) x.LightCruiserClass, True)
+        Dim ship = f.Ship
+        Assert.All(ship.Proue.item_list.Cast(Of WindowsApplication1.Weapon)(), Sub(w) Assert.True(w.isTorpTube))
+        f.ProueNovaOnly.Checked = True
+        Generate(Function(x) x.CruiserClass, True)
+        ship = f.Ship
+        Assert.All(ship.Proue.item_list.Cast(Of WindowsApplication1.Weapon)(), Sub(w) Assert.True(w.isNovaCannon))
+        For Each mount In {ship.Dorsal.item_list.Count <= ship.Dorsal.max_module, ship.Babord.item_list.Count <= ship.Babord.max_module,
+                           ship.Tribord.item_list.Count <= ship.Tribord.max_module, ship.Carene.item_list.Count <= ship.Carene.max_module,
+                           ship.Proue.item_list.Count <= ship.Proue.max_module}
+            Assert.True(mount)
+        Next
+        Assert.All(ship.Babord.item_list.Cast(Of WindowsApplication1.Weapon)(), Sub(w) Assert.EndsWith("(Babord)", w.ToString()))
+        f.ProueAl.Checked = True
+        f.BfK.Checked = False
+    End Sub
+
+    <Fact>
+    Sub ForbiddenArmoredProwIsNeverFitted()
+        Dim f = ShownForm1()
+        f.NoArmoredProw.Checked = True
+        For attempt = 1 To 5
+            Generate(Function(x) x.CruiserClass)
+            Assert.True(f.Ship.NoArmoredProue)
+            Assert.DoesNotContain(f.Ship.internalModule.Cast(Of WindowsApplication1.BaseModule)(), Function(m) m.isArmoredProue)
+        Next
+        f.NoArmoredProw.Checked = False
+    End Sub
+
+    <Fact>
+    Sub LandingBaysOpenTheAircraftWindowWithTheirStrength()
+        App.AirCraftList.Hide()
+        Dim f = ShownForm1()
+        Dim bays As List(Of WindowsApplication1.Weapon) = Nothing
+        For attempt = 1 To 20
+            Generate(Function(x) x.GrandCruiserClass, True)
+            bays = Weapons(f.Ship).Where(Function(w) w.id >= 119 AndAlso w.id <= 122).ToList()
+            If bays.Count > 0 Then Exit For
+        Next
+        Assert.NotEmpty(bays)
+        Assert.True(App.AirCraftList.Visible)
+        Assert.Equal(bays.Sum(Function(w) w.Strength), CInt(App.AirCraftList.LaunchBayStrength))
+        f.BfK.Checked = False
+    End Sub
+
+    <Fact>
+    Sub FleetPanelOpensAircraftWindowWithBayStrength()
+        Dim f = ShownForm1()
+        Click(f.Button2)
+        Dim panel = App.Forced_Aircraft_Display
+        Assert.True(panel.Visible)
+        panel.NumericUpDown1.Value = 3
+        Click(panel.Button1)
+        Assert.False(panel.Visible)
+        Assert.True(App.AirCraftList.Visible)
+        Assert.EndsWith("/3)", App.AirCraftList.Label1.Text)
     End Sub
 
     <Fact>
@@ -84,5 +167,15 @@ Public Class MainWindowTests
         App.Torpedo_Manager.Hide()
         Click(f.Button3)
         Assert.True(App.Torpedo_Manager.Visible)
+    End Sub
+
+    <Fact>
+    Sub ModuleByNameFollowsTheCheckedClass()
+        Dim f = ShownForm1()
+        f.TransportClass.Checked = True
+        Assert.Equal(7, f.getModuleFromName("(7) Grande Soute").id)
+        f.CorvetteClass.Checked = True
+        Assert.Equal("", f.getModuleFromName("(7) Grande Soute"))
+        f.TransportClass.Checked = True
     End Sub
 End Class

@@ -1,13 +1,5 @@
 Public Class PlanTests
 
-    Private Shared Function Generated() As WindowsApplication1.Form1
-        Dim f = App.Form1
-        f.Show()
-        f.TransportClass.Checked = True
-        Click(f.CreateNewShip)
-        Return f
-    End Function
-
     Private Shared Function Shown() As String
         Dim d = App.Display
         Return d.Text & "|" & String.Join("|", d.Controls.OfType(Of Label)().Select(Function(l) l.Text)) &
@@ -16,7 +8,7 @@ Public Class PlanTests
 
     <Fact>
     Sub SavingWritesThePlanAndSaysSo()
-        Generated()
+        Generate(Function(x) x.TransportClass)
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".vsc")
         Assert.Equal(2, Click(App.Display.Button1, AnswerFileDialog(path)))
         Assert.True(New IO.FileInfo(path).Length > 0)
@@ -25,19 +17,17 @@ Public Class PlanTests
 
     <Fact>
     Sub LoadingAPlanShowsTheSavedShip()
-        Dim f = Generated()
+        Dim f = Generate(Function(x) x.TransportClass)
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".vsc")
         Click(App.Display.Button1, AnswerFileDialog(path))
         Dim saved = Shown()
         Dim savedShip = f.Ship
-        f.CruiserClass.Checked = True
-        Click(f.CreateNewShip)
+        Generate(Function(x) x.CruiserClass)
         Assert.NotEqual(saved, Shown())
         Assert.Equal(2, Click(f.Button1, AnswerFileDialog(path)))
         Assert.NotSame(savedShip, f.Ship)
         Assert.Equal(saved, Shown())
         Assert.True(App.WeaponUtility.Visible)
         IO.File.Delete(path)
-        f.TransportClass.Checked = True
     End Sub
 End Class

@@ -43,4 +43,34 @@ Module Ui
                    End If
                End Sub
     End Function
+
+    ''' <summary>
+    ''' Shows the main window, checks a class and the BfK expansion, and generates a ship.
+    ''' </summary>
+    Function Generate(ByVal shipClass As Func(Of WindowsApplication1.Form1, RadioButton), Optional ByVal bfk As Boolean = False) As WindowsApplication1.Form1
+        Dim f = App.Form1
+        f.Show()
+        shipClass(f).Checked = True
+        f.BfK.Checked = bfk
+        Click(f.CreateNewShip)
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Lets the message loop run, so the windows' timers tick.
+    ''' </summary>
+    Sub Wait(ByVal milliseconds As Integer)
+        Dim until = Now.AddMilliseconds(milliseconds)
+        While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' The Armement log's lines written since it held count lines.
+    ''' </summary>
+    Function LogSince(ByVal count As Integer) As List(Of String)
+        Return App.WeaponUtility.ListBox2.Items.Cast(Of Object)().Skip(count).Select(Function(i) i.ToString()).ToList()
+    End Function
 End Module
