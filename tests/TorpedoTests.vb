@@ -96,7 +96,7 @@ Public Class TorpedoTests
         Click(t.Button1)
         Dim log = Attack(0, 2)
         Assert.Contains("(Torpille Melta Standard) Réussite avec ", log(0))
-        Dim degrees = Decimal.Parse(log(0).Split({" avec "}, StringSplitOptions.None)(1).Split(" "c)(0))
+        Dim rolled = Degrees(log(0))
         Dim hits = 0
         Dim i = 1
         While i < log.Count
@@ -117,7 +117,7 @@ Public Class TorpedoTests
             i += 1
             hits += 1
         End While
-        Assert.Equal(Math.Min(Math.Floor(degrees + 1), 6), hits)
+        Assert.Equal(Math.Min(Math.Floor(rolled + 1), 6), hits)
         t.ShooterStats.Checked = True
     End Sub
 

@@ -73,4 +73,11 @@ Module Ui
     Function LogSince(ByVal count As Integer) As List(Of String)
         Return App.WeaponUtility.ListBox2.Items.Cast(Of Object)().Skip(count).Select(Function(i) i.ToString()).ToList()
     End Function
+
+    ''' <summary>
+    ''' The degrees of a logged roll, as in "... Réussite avec 2.5 degrés (45)".
+    ''' </summary>
+    Function Degrees(ByVal line As String) As Decimal
+        Return Decimal.Parse(line.Split({" avec "}, StringSplitOptions.None)(1).Split(" "c)(0))
+    End Function
 End Module

@@ -26,10 +26,6 @@ Public Class WeaponTests
         Return LogSince(before)
     End Function
 
-    Private Shared Function Degrees(ByVal line As String) As Decimal
-        Return Decimal.Parse(line.Split({" avec "}, StringSplitOptions.None)(1).Split(" "c)(0))
-    End Function
-
     Private Shared Function DiceOf(ByVal hitLine As String) As Integer
         Return hitLine.Split(":"c)(1).Split("("c)(0).Split("+"c).Sum(Function(d) CInt(d))
     End Function
