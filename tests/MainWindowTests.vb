@@ -102,6 +102,7 @@ Public Class MainWindowTests
     <Fact>
     Sub ProwParameterAndMountCapacityRuleTheWeapons()
         Dim f = ShownForm1()
+        f.Hp3.Checked = True
         f.ProueTubeOnly.Checked = True
         Generate(Function(x) x.LightCruiserClass, True)
         Dim ship = f.Ship
@@ -117,7 +118,7 @@ Public Class MainWindowTests
         Next
         Assert.All(ship.Babord.item_list.Cast(Of WindowsApplication1.Weapon)(), Sub(w) Assert.EndsWith("(Babord)", w.ToString()))
         f.ProueAl.Checked = True
-        f.BfK.Checked = False
+        f.Hp0.Checked = True
     End Sub
 
     <Fact>
