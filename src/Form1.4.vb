@@ -68,14 +68,21 @@ Partial Public Class Form1
 
         ' Only slots still holding the id -1 placeholder are filled here, so anything placed by
         ' the steps above is kept.
-        If Ship.ShipGenerator_Plasma.id < 0 Then TakeGenerator()
-        If Ship.ShipWarpGenerator.id < 0 Then TakeWarpReactor()
-        If Ship.ShipGeller.id < 0 Then TakeGeller()
-        If Ship.ShipShield.id < 0 Then TakeShield()
-        If Ship.ShipPasserelle.id < 0 Then TakePasserelle()
-        If Ship.ShipAtmoGen.id < 0 Then TakeAtmoGen()
-        If Ship.ShipQuartier.id < 0 Then TakeQuartier()
-        If Ship.ShipDetector.id < 0 Then TakeDetector()
+        Try
+            If Ship.ShipGenerator_Plasma.id < 0 Then TakeGenerator()
+            If Ship.ShipWarpGenerator.id < 0 Then TakeWarpReactor()
+            If Ship.ShipGeller.id < 0 Then TakeGeller()
+            If Ship.ShipShield.id < 0 Then TakeShield()
+            If Ship.ShipPasserelle.id < 0 Then TakePasserelle()
+            If Ship.ShipAtmoGen.id < 0 Then TakeAtmoGen()
+            If Ship.ShipQuartier.id < 0 Then TakeQuartier()
+            If Ship.ShipDetector.id < 0 Then TakeDetector()
+        Catch ex As ArgumentOutOfRangeException
+            ' A step found nothing that fits what the earlier draws left: the ship is drawn again
+            ' from the start.
+            CreateNewShip_Click(sender, e)
+            Exit Sub
+        End Try
 
         TakeEquipage()
         TakeWeapon()

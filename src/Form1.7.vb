@@ -211,9 +211,9 @@ Partial Public Class Form1
         Next
 
         Dim R As New Random()
-        ' At least one reactor must pass. With an empty list R.Next(0, 0) returns 0, and indexing
-        ' an empty ArrayList throws ArgumentOutOfRangeException. The same holds for every Take
-        ' method below.
+        ' With an empty list R.Next(0, 0) returns 0, and indexing an empty ArrayList throws
+        ' ArgumentOutOfRangeException, as in every Take method below; CreateNewShip_Click then
+        ' draws the ship again from the start.
         Ship.ShipWarpGenerator = PossibleReactorList(R.Next(0, PossibleReactorList.Count))
         AddedModuleImpact(Ship.ShipWarpGenerator)
     End Sub

@@ -80,6 +80,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub SmallHullsAreDrawnAgainUntilEveryComponentFits()
+        Dim f = ShownForm1()
+        f.DlT.Checked = False
+        f.AqHost.Checked = False
+        For attempt = 1 To 100
+            f.Es0.Checked = True
+            f.Hp0.Checked = True
+            App.Display.Hide()
+            Generate(Function(x) x.CorvetteClass, True)
+            Assert.True(App.Display.Visible)
+        Next
+        f.Hp0.Checked = True
+    End Sub
+
+    <Fact>
     Sub RolledTraitsAreCheckedAndChosenOnesKept()
         Dim f = ShownForm1()
         f.Es0.Checked = True
