@@ -259,7 +259,7 @@ Partial Public Class Form1
 
         'Blindage renforcé classe 1
 
-        MyNewModule = New ShipModule(23, "Ship.Blindage renforcé", 0, 1, 2)
+        MyNewModule = New ShipModule(23, "Blindage renforcé", 0, 1, 2)
         ' OnlyOnce is set on the class 1 and on the class 2 armour, each on its own entry. The two
         ' entries share one Nom.
         MyNewModule.affectsBlindage = 1
@@ -275,7 +275,7 @@ Partial Public Class Form1
 
         'Blindage renforcé classe 2
 
-        MyNewModule = New ShipModule(24, "Ship.Blindage renforcé", 0, 2, 2)
+        MyNewModule = New ShipModule(24, "Blindage renforcé", 0, 2, 2)
         MyNewModule.affectsBlindage = 1
         MyNewModule.affectsManeuvrability = -2
         MyNewModule.CorvetteCanTakeIt = False
@@ -434,7 +434,7 @@ Partial Public Class Form1
         'COQUE ANTI WARP
         '-----------------------------------------------------------------
 
-        MyNewGeller = New Geller(38, "Ship.Coque anti-warp", 1, 0, 2)
+        MyNewGeller = New Geller(38, "Coque anti-warp", 1, 0, 2)
 
         GellerList.Add(MyNewGeller)
         'BOUCLIER CLASSE 1
@@ -1282,6 +1282,7 @@ Partial Public Class Form1
         MyNewQuartierEquipageH.CruiserCanTakeIt = False
         MyNewQuartierEquipageH.BattleCruiserCanTakeIt = False
         MyNewQuartierEquipageH.GrandCruiserCanTakeIt = False
+        QuartiersEquipage.Add(MyNewQuartierEquipageH)
 
         MyNewQuartierEquipageH = New QuartierEquipage(99, "Bilge-Rat Quaters", 2, 3, 0)
         MyNewQuartierEquipageH.isBfk = True
@@ -1289,6 +1290,7 @@ Partial Public Class Form1
         MyNewQuartierEquipageH.CorvetteCanTakeIt = False
         MyNewQuartierEquipageH.FrigateCanTakeIt = False
         MyNewQuartierEquipageH.TransportCanTakeIt = False
+        QuartiersEquipage.Add(MyNewQuartierEquipageH)
 
 
         'Détecteurs heresy
@@ -2277,6 +2279,8 @@ Partial Public Class Form1
         MyNewModule.BattleCruiserCanTakeIt = False
         MyNewModule.OnlyOnce = True
 
+        ModuleList.Add(MyNewModule)
+
         'CLASSE 2
         MyNewModule = New ShipModule(181, "Voile Empyréen", 5, 0, 2)
         MyNewModule.isDlt = True
@@ -2299,6 +2303,8 @@ Partial Public Class Form1
         MyNewModule.BattleCruiserCanTakeIt = False
         MyNewModule.OnlyOnce = True
 
+        ModuleList.Add(MyNewModule)
+
         'proue renforcée : grande frégate et au dessus
         MyNewModule = New ShipModule(183, "Proue renforcée", 0, 3, 1)
         MyNewModule.isDlt = True
@@ -2320,6 +2326,7 @@ Partial Public Class Form1
         MyNewModule.CruiserCanTakeIt = False
         MyNewModule.GrandCruiserCanTakeIt = False
         MyNewModule.BattleCruiserCanTakeIt = False
+        ModuleList.Add(MyNewModule)
         'ARBORETUM C2
         '+2 effectif
         MyNewModule = New ShipModule(185, "Arboretum", 2, 3, 1)
@@ -2520,7 +2527,7 @@ Partial Public Class Form1
         MyNewAtmoSysH.FrigateCanTakeIt = False
         AtmosphereSystemList.Add(MyNewAtmoSysH)
 
-        MyNewDetecteurh = New Detecteur(204, "W–240 Passive Ship.Detection Arrays", 3, 0, 1)
+        MyNewDetecteurh = New Detecteur(204, "W–240 Passive Detection Arrays", 3, 0, 1)
         MyNewDetecteurh.isFromHostAq = True
         Detecteurs.Add(MyNewDetecteurh)
 

@@ -101,7 +101,10 @@ Partial Public Class Form1
         If Me.TransportClass.Checked Then
             coque.Add(0)
             coque.Add(1)
-            If Me.DlT.Checked Then coque.Add(3)
+            If Me.DlT.Checked Then
+                coque.Add(2)
+                coque.Add(3)
+            End If
             If Me.BfK.Checked Then
                 coque.Add(13)
                 coque.Add(14)

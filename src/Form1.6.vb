@@ -52,9 +52,9 @@ Partial Public Class Form1
         If TransportClass.Checked Then
             Ship.ShipGenerator_Plasma = GeneratorList(0)
         ElseIf CorvetteClass.Checked Or FrigateClass.Checked Then
-            Ship.ShipGenerator_Plasma = GeneratorList(1)
-        Else
             Ship.ShipGenerator_Plasma = GeneratorList(2)
+        Else
+            Ship.ShipGenerator_Plasma = GeneratorList(3)
         End If
         AddedModuleImpact(Ship.ShipGenerator_Plasma)
     End Sub

@@ -168,9 +168,8 @@ Partial Public Class Form1
         Dim rnd As New Random
         Dim i As Integer = 0
 
-        Dim ListTemp As New ArrayList
-
         While i < QteArcheotech
+            Dim ListTemp As New ArrayList
 
             For Each element In ArcheotchModules
                 If CanAddThisModule(element, False, True) = True Then
@@ -212,9 +211,9 @@ Partial Public Class Form1
     Private Sub TakeXenotech()
         Dim rnd As New Random
         Dim i As Integer = 0
-        Dim ListTemp As New ArrayList
 
         While i < QteXeno
+            Dim ListTemp As New ArrayList
 
             For Each element In XenotchModules
                 If CanAddThisModule(element, False, True) = True Then

@@ -77,8 +77,9 @@ Public Class Weapon
     End Function
     
     ''' <summary>
-    ''' The copy keeps the id, costs, placement flags, landing-bay flag and stats. It does not keep
-    ''' the other BaseModule flags such as isArcheotech, nor DetailedData or Position.
+    ''' The copy keeps the id, costs, placement flags, landing-bay flag, stats and its effects on
+    ''' manoeuvrability and hull. It does not keep the other BaseModule flags such as isArcheotech,
+    ''' nor DetailedData or Position.
     ''' </summary>
     Public Function getClone()
         Dim Copies As New Weapon(Me.id, Me.Nom, Me.EnergyCost, Me.SpaceCost, Me.PVCost)
@@ -89,6 +90,8 @@ Public Class Weapon
         Copies.isNovaCannon = Me.isNovaCannon
         Copies.isTorpTube = Me.isTorpTube
         Copies.isLandingBay = Me.isLandingBay
+        Copies.affectsManeuvrability = Me.affectsManeuvrability
+        Copies.affectsCoque = Me.affectsCoque
         Copies.Strength = Me.Strength
         Copies.FirePower = Me.FirePower
         Copies.CriticRating = Me.CriticRating

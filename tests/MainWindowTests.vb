@@ -84,6 +84,8 @@ Public Class MainWindowTests
         Dim f = ShownForm1()
         f.DlT.Checked = False
         f.AqHost.Checked = False
+        f.BonusModuleArcheotech.Value = 2
+        f.BonusModuleXeno.Value = 2
         For attempt = 1 To 100
             f.Es0.Checked = True
             f.Hp0.Checked = True
@@ -91,7 +93,53 @@ Public Class MainWindowTests
             Generate(Function(x) x.CorvetteClass, True)
             Assert.True(App.Display.Visible)
         Next
+        f.BonusModuleArcheotech.Value = 0
+        f.BonusModuleXeno.Value = 0
         f.Hp0.Checked = True
+    End Sub
+
+    <Fact>
+    Sub BonusDrawsNeverRepeatAnOnlyOnceModule()
+        Dim f = ShownForm1()
+        f.BonusModuleArcheotech.Value = 3
+        f.BonusModuleXeno.Value = 3
+        For attempt = 1 To 40
+            f.Es0.Checked = True
+            f.Hp0.Checked = True
+            Generate(Function(x) x.TransportClass)
+            Dim onlyOnce = f.Ship.internalModule.Cast(Of WindowsApplication1.BaseModule)().Where(Function(m) m.OnlyOnce).Select(Function(m) m.id).ToList()
+            Assert.Equal(onlyOnce.Count, onlyOnce.Distinct().Count())
+        Next
+        f.BonusModuleArcheotech.Value = 0
+        f.BonusModuleXeno.Value = 0
+        f.Hp0.Checked = True
+    End Sub
+
+    <Fact>
+    Sub TransportsWithDlTIncludeTheLokiHull()
+        Dim f = ShownForm1()
+        f.DlT.Checked = True
+        Dim hulls As New HashSet(Of Integer)
+        For attempt = 1 To 40
+            Generate(Function(x) x.TransportClass)
+            hulls.Add(f.Ship.ModeleCoque)
+        Next
+        Assert.Contains(2, hulls)
+        f.DlT.Checked = False
+        f.Hp0.Checked = True
+    End Sub
+
+    <Fact>
+    Sub CruiserReactorPowersItsMounts()
+        Dim f = ShownForm1()
+        f.DlT.Checked = False
+        f.AqHost.Checked = False
+        For attempt = 1 To 60
+            f.Es0.Checked = True
+            f.Hp0.Checked = True
+            Generate(Function(x) x.CruiserClass)
+            Assert.NotEmpty(Weapons(f.Ship))
+        Next
     End Sub
 
     <Fact>
@@ -190,6 +238,9 @@ Public Class MainWindowTests
         Dim f = ShownForm1()
         f.TransportClass.Checked = True
         Assert.Equal(7, f.getModuleFromName("(7) Grande Soute").id)
+        For Each id In {98, 180, 182, 184}
+            Assert.Equal(id, f.getModuleFromName("(" & id & ") x").id)
+        Next
         f.CorvetteClass.Checked = True
         Assert.Equal("", f.getModuleFromName("(7) Grande Soute"))
         f.TransportClass.Checked = True
