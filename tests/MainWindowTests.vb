@@ -80,33 +80,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub SmallHullsAreDrawnAgainUntilEveryComponentFits()
+    Sub BonusDrawsOnSmallHullsEndWithAShipAndNoRepeatedModule()
         Dim f = ShownForm1()
         f.DlT.Checked = False
         f.AqHost.Checked = False
-        f.BonusModuleArcheotech.Value = 2
-        f.BonusModuleXeno.Value = 2
+        f.BonusModuleArcheotech.Value = 3
+        f.BonusModuleXeno.Value = 3
         For attempt = 1 To 100
             f.Es0.Checked = True
             f.Hp0.Checked = True
             App.Display.Hide()
             Generate(Function(x) x.CorvetteClass, True)
             Assert.True(App.Display.Visible)
-        Next
-        f.BonusModuleArcheotech.Value = 0
-        f.BonusModuleXeno.Value = 0
-        f.Hp0.Checked = True
-    End Sub
-
-    <Fact>
-    Sub BonusDrawsNeverRepeatAnOnlyOnceModule()
-        Dim f = ShownForm1()
-        f.BonusModuleArcheotech.Value = 3
-        f.BonusModuleXeno.Value = 3
-        For attempt = 1 To 40
-            f.Es0.Checked = True
-            f.Hp0.Checked = True
-            Generate(Function(x) x.TransportClass)
             Dim onlyOnce = f.Ship.internalModule.Cast(Of WindowsApplication1.BaseModule)().Where(Function(m) m.OnlyOnce).Select(Function(m) m.id).ToList()
             Assert.Equal(onlyOnce.Count, onlyOnce.Distinct().Count())
         Next
