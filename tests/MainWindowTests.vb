@@ -198,6 +198,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub MountedHoldLandingBayKeepsItsManoeuvrabilityAndHullCosts()
+        Dim f = ShownForm1()
+        Dim holdBay As WindowsApplication1.Weapon = Nothing
+        For attempt = 1 To 60
+            Generate(Function(x) x.TransportClass, True)
+            holdBay = Weapons(f.Ship).FirstOrDefault(Function(w) w.id = 119)
+            If holdBay IsNot Nothing Then Exit For
+        Next
+        Assert.NotNull(holdBay)
+        Assert.Equal({-5, -5}, {holdBay.affectsManeuvrability, holdBay.affectsCoque})
+        f.BfK.Checked = False
+    End Sub
+
+    <Fact>
     Sub FleetPanelOpensAircraftWindowWithBayStrength()
         Dim f = ShownForm1()
         Click(f.Button2)
