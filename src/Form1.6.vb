@@ -95,10 +95,11 @@ Partial Public Class Form1
 
             If System.IO.File.Exists(OpenFileDialog1.FileName) = True Then
                 Ship = New Ship()
-                Dim stream As System.IO.Stream = System.IO.File.OpenRead(OpenFileDialog1.FileName)
-                Dim deserializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                Ship = deserializer.Deserialize(stream)
-                stream.Close()
+                Using stream As System.IO.Stream = System.IO.File.OpenRead(OpenFileDialog1.FileName)
+                    Dim deserializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    deserializer.Binder = New ShipPlanBinder
+                    Ship = deserializer.Deserialize(stream)
+                End Using
                 Call Load_Display_Data()
                 MsgBox("Fichier chargé!")
             Else
