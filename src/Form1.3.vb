@@ -2253,7 +2253,7 @@ Partial Public Class Form1
 
         'classe 2
 
-        MyNewModule = New ShipModule(178, "Générateur de Plasma Auxiliaire", 10, 6, 1)
+        MyNewModule = New ShipModule(178, "Générateur de Plasma Auxiliaire", -10, 6, 1)
         MyNewModule.isDlt = True
         MyNewModule.CorvetteCanTakeIt = False
         MyNewModule.TransportCanTakeIt = False
@@ -2371,7 +2371,7 @@ Partial Public Class Form1
         'ARCHEOTECH CLASSE 2
 
         MyNewBouclierCastellan = New Bouclier(190, "Bouclier double Castellan", 7, 2, 2)
-        MyNewBouclierCastellan.BonusShield = 1
+        MyNewBouclierCastellan.BonusShield = 2
         MyNewBouclierCastellan.isDlt = True
         MyNewBouclierCastellan.CorvetteCanTakeIt = False
         MyNewBouclierCastellan.FrigateCanTakeIt = False

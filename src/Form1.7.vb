@@ -295,9 +295,9 @@ Partial Public Class Form1
     Private Sub TakeEquipage()
         Dim PossibleQuality As New ArrayList
         PossibleQuality.Add(0)
-        PossibleQuality.Add(1)
-        ' Quality 2 needs more than 5 PV of headroom and quality 3 more than 15. Example: MaxPV 40
-        ' and PV 30 leave 10, so the choices are 0, 1 and 2.
+        If MaxPV.Value - Ship.PV >= 5 Then PossibleQuality.Add(1)
+        ' Quality 1 needs the 5 PV it costs, quality 2 more than 5 PV of headroom and quality 3
+        ' more than 15. Example: MaxPV 40 and PV 30 leave 10, so the choices are 0, 1 and 2.
         If MaxPV.Value - Ship.PV > 5 Then PossibleQuality.Add(2)
         If MaxPV.Value - Ship.PV > 15 Then PossibleQuality.Add(3)
 
@@ -306,9 +306,7 @@ Partial Public Class Form1
 
         'traitement de la qualité de l'equipage
         Select Case Ship.EquipageQuality
-            ' Quality 0 refunds 5 PV and quality 1 costs 5. Quality 1 is offered without a
-            ' headroom check, so with 3 PV left PV ends 2 above MaxPV. Qualities 2 and 3 change no
-            ' PV here.
+            ' Quality 0 refunds 5 PV and quality 1 costs 5. Qualities 2 and 3 change no PV here.
             Case 0
                 Ship.PV -= 5
             Case 1

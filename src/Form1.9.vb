@@ -20,12 +20,12 @@ Partial Public Class Form1
         Display.ListBox1.Items.Add(Ship.ShipQuartier)
         Display.ListBox1.Items.Add(Ship.ShipDetector)
         Dim NumberOfTorpTube As Integer = 0
-        ' Landing bay strengths are added up across all five locations. For example, bays of
-        ' strength 2 and 1 give 3.
+        ' Tube and landing bay strengths are added up across all five locations. For example, bays
+        ' of strength 2 and 1 give 3.
         Dim NumberOfLandingBays As Integer = 0
         For Each wpn As Weapon In Ship.Proue.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube = wpn.Strength
+                NumberOfTorpTube += wpn.Strength
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -36,7 +36,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Dorsal.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube = CType(wpn.Strength, Integer)
+                NumberOfTorpTube += CType(wpn.Strength, Integer)
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -47,7 +47,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Babord.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube = CType(wpn.Strength, Integer)
+                NumberOfTorpTube += CType(wpn.Strength, Integer)
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -58,7 +58,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Tribord.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube = CType(wpn.Strength, Integer)
+                NumberOfTorpTube += CType(wpn.Strength, Integer)
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -70,7 +70,7 @@ Partial Public Class Form1
 
         For Each wpn In Ship.Carene.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube = CType(wpn.Strength, Integer)
+                NumberOfTorpTube += CType(wpn.Strength, Integer)
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength

@@ -66,6 +66,15 @@ Public Class MainWindowTests
             Assert.Equal(Weapons(ship).Count(), App.WeaponUtility.ListBox1.Items.Count)
             Assert.True(App.WeaponUtility.Visible)
         Next
+        ' A transport hull of 20 points in a budget of 22 leaves no room for the crew's 5 points.
+        f.BfK.Checked = False
+        f.TransportClass.Checked = True
+        f.MaxPV.Value = 22
+        For attempt = 1 To 15
+            Click(f.CreateNewShip)
+            Assert.True(f.Ship.PV <= 22)
+        Next
+        f.MaxPV.Value = 40
     End Sub
 
     <Fact>
@@ -242,6 +251,8 @@ Public Class MainWindowTests
         Next
         f.CorvetteClass.Checked = True
         Assert.Equal("", f.getModuleFromName("(7) Grande Soute"))
+        f.CruiserClass.Checked = True
+        Assert.True(f.getModuleFromName("(178) Générateur de Plasma Auxiliaire").EnergyCost < 0)
         f.TransportClass.Checked = True
     End Sub
 End Class
