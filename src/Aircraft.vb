@@ -118,7 +118,7 @@ Public Class Aircraft
         clone.Bomber = Bomber
         clone.Assault = Assault
         clone.Nom = Nom
-        clone.NameToDisplay = NameToDisplay
+        clone.UpdateName()
         clone.isFromEmpire = isFromEmpire
         clone.isFromChaos = isFromChaos
         clone.isFromEldar = isFromEldar
@@ -165,7 +165,7 @@ Public Class Aircraft
 
     ''' <summary>
     ''' Qte craft are lost, one fewer if Durable and one more if Fragile, so a Fragile squadron hit
-    ''' for 3 loses 4. An adjusted Qte of zero or less changes nothing.
+    ''' for 3 loses 4, down to none left. An adjusted Qte of zero or less changes nothing.
     ''' </summary>
     Public Sub ImpactDetailedLoss(Qte)
         If Durable Then
@@ -179,7 +179,7 @@ Public Class Aircraft
             WeaponUtility.WasUpdated()
         End If
         If Qte > 0 Then
-            SquadronSize = SquadronSize - Qte
+            SquadronSize = Math.Max(SquadronSize - Qte, 0)
         End If
         UpdateName()
     End Sub

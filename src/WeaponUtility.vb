@@ -61,7 +61,7 @@ Public Class WeaponUtility
         End If
 
         If IsSuccess Then
-            r = New Random()
+            r = New Random(r.Next())
             'Is Critical?
             If Firing.CriticRating <> 0 Then
                 ' Whole degrees must reach CriticRating; a rating of 0 means no critical from
