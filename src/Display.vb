@@ -6,10 +6,10 @@ Public Class Display
         SaveFileDialog1.Filter = "Fichiers de vaisseaux|*.vsc|Tous les fichiers|*.*"
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim stream As System.IO.Stream = System.IO.File.Create(SaveFileDialog1.FileName)
-            Dim serializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            serializer.Serialize(stream, Form1.Ship)
-            stream.Close()
+            Using stream As System.IO.Stream = System.IO.File.Create(SaveFileDialog1.FileName)
+                Dim serializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                serializer.Serialize(stream, Form1.Ship)
+            End Using
             MsgBox("Fichier sauvegardé!")
         End If
 
