@@ -182,21 +182,21 @@ Partial Public Class Form1
     ''' <summary>
     ''' Undoes AddedModuleImpact field by field, with the same NoEffectOnSpeed rule for speed.
     ''' </summary>
-    Private Function RemovedModuleImpact(ByVal Moduleadded As Object) As Object
+    Private Function RemovedModuleImpact(ByVal ModuleRemoved As Object) As Object
         'a task called to address any impact of the module removed from the ship
-        Ship.Energyz += Moduleadded.EnergyCost
-        Ship.PV -= Moduleadded.PVCost
-        Ship.Espace += Moduleadded.SpaceCost
+        Ship.Energyz += ModuleRemoved.EnergyCost
+        Ship.PV -= ModuleRemoved.PVCost
+        Ship.Espace += ModuleRemoved.SpaceCost
 
-        Ship.Manoeuvrabilite -= Moduleadded.affectsManeuvrability
-        Ship.Coque -= Moduleadded.affectsCoque
-        Ship.Blindage -= Moduleadded.affectsBlindage
-        Ship.Moral -= Moduleadded.affectsMoral
-        Ship.Effectifs -= Moduleadded.affectsEffectif
-        Ship.Detection -= Moduleadded.affectsDetection
-        Ship.IndiceT -= Moduleadded.affectsIndiceT
+        Ship.Manoeuvrabilite -= ModuleRemoved.affectsManeuvrability
+        Ship.Coque -= ModuleRemoved.affectsCoque
+        Ship.Blindage -= ModuleRemoved.affectsBlindage
+        Ship.Moral -= ModuleRemoved.affectsMoral
+        Ship.Effectifs -= ModuleRemoved.affectsEffectif
+        Ship.Detection -= ModuleRemoved.affectsDetection
+        Ship.IndiceT -= ModuleRemoved.affectsIndiceT
 
-        If Not Ship.NoEffectOnSpeed Then Ship.Vitesse -= Moduleadded.affectsSpeed
+        If Not Ship.NoEffectOnSpeed Then Ship.Vitesse -= ModuleRemoved.affectsSpeed
         Return 0
     End Function
 
@@ -221,8 +221,8 @@ Partial Public Class Form1
     Private Sub TakeGeller()
         Dim PossibleGellerList As New ArrayList
 
-        For Each PSR As Geller In GellerList
-            If CanAddThisModule(PSR, False, True) Then PossibleGellerList.Add(PSR)
+        For Each geller As Geller In GellerList
+            If CanAddThisModule(geller, False, True) Then PossibleGellerList.Add(geller)
         Next
 
         Dim R As New Random()

@@ -36,7 +36,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Dorsal.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube += CType(wpn.Strength, Integer)
+                NumberOfTorpTube += wpn.Strength
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -47,7 +47,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Babord.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube += CType(wpn.Strength, Integer)
+                NumberOfTorpTube += wpn.Strength
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -58,7 +58,7 @@ Partial Public Class Form1
         Next
         For Each wpn In Ship.Tribord.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube += CType(wpn.Strength, Integer)
+                NumberOfTorpTube += wpn.Strength
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength
@@ -70,7 +70,7 @@ Partial Public Class Form1
 
         For Each wpn In Ship.Carene.item_list
             If wpn.isTorpTube Then
-                NumberOfTorpTube += CType(wpn.Strength, Integer)
+                NumberOfTorpTube += wpn.Strength
             End If
             If wpn.isLandingBay Then
                 NumberOfLandingBays += wpn.Strength

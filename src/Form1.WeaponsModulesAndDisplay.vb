@@ -12,103 +12,97 @@ Partial Public Class Form1
         ' Proue
         Dim rnd As New Random
 
-        Dim ClothesList As New ArrayList
-
         ' The candidate list is rebuilt on every pass rather than once per mount, so
         ' CanAddThisWeapon is asked again after each addition.
         While Ship.Proue.item_list.Count() < Ship.Proue.max_module
-            Dim CrewmembersList As New ArrayList
-            For Each tchic As Weapon In WeaponList
-                If CanAddThisWeapon(tchic, False, True, False, True) = True Then
-                    CrewmembersList.Add(tchic)
+            Dim PossibleWeaponList As New ArrayList
+            For Each weapon As Weapon In WeaponList
+                If CanAddThisWeapon(weapon, False, True, False, True) = True Then
+                    PossibleWeaponList.Add(weapon)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
+            If PossibleWeaponList.Count > 0 Then
                 ' rnd.Next(0, Count) excludes its upper bound, so the index runs from 0 to Count -
                 ' 1. The Count > 0 test keeps that range non-empty.
-                Dim newTchic As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
-                newTchic.Position = "Proue"
-                Ship.Proue.item_list.Add(newTchic)
-                AddedModuleImpact(newTchic)
+                Dim newWeapon As Weapon = PossibleWeaponList.Item(rnd.Next(0, PossibleWeaponList.Count)).getClone()
+                newWeapon.Position = "Proue"
+                Ship.Proue.item_list.Add(newWeapon)
+                AddedModuleImpact(newWeapon)
             Else
                 Exit While
             End If
         End While
         ' Dorsale
-        ClothesList = New ArrayList
         While Ship.Dorsal.item_list.Count < Ship.Dorsal.max_module
-            Dim CrewmembersList As New ArrayList
-            For Each tchic As Weapon In WeaponList
-                If CanAddThisWeapon(tchic, False, False, True, False) = True Then
-                    CrewmembersList.Add(tchic)
+            Dim PossibleWeaponList As New ArrayList
+            For Each weapon As Weapon In WeaponList
+                If CanAddThisWeapon(weapon, False, False, True, False) = True Then
+                    PossibleWeaponList.Add(weapon)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
-                Dim newTchic1 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
-                newTchic1.Position = "Dorsal"
-                Ship.Dorsal.item_list.Add(newTchic1)
-                AddedModuleImpact(newTchic1)
+            If PossibleWeaponList.Count > 0 Then
+                Dim newWeapon As Weapon = PossibleWeaponList.Item(rnd.Next(0, PossibleWeaponList.Count)).getClone()
+                newWeapon.Position = "Dorsal"
+                Ship.Dorsal.item_list.Add(newWeapon)
+                AddedModuleImpact(newWeapon)
             Else
                 Exit While
             End If
         End While
         ' Babord
-        ClothesList = New ArrayList
         While Ship.Babord.item_list.Count < Ship.Babord.max_module
-            Dim CrewmembersList As New ArrayList
-            For Each tchic As Weapon In WeaponList
-                If CanAddThisWeapon(tchic, True, False, False, False) = True Then
-                    CrewmembersList.Add(tchic)
+            Dim PossibleWeaponList As New ArrayList
+            For Each weapon As Weapon In WeaponList
+                If CanAddThisWeapon(weapon, True, False, False, False) = True Then
+                    PossibleWeaponList.Add(weapon)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
-                Dim newTchic2 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
-                newTchic2.Position = "Babord"
-                Ship.Babord.item_list.Add(newTchic2)
-                AddedModuleImpact(newTchic2)
+            If PossibleWeaponList.Count > 0 Then
+                Dim newWeapon As Weapon = PossibleWeaponList.Item(rnd.Next(0, PossibleWeaponList.Count)).getClone()
+                newWeapon.Position = "Babord"
+                Ship.Babord.item_list.Add(newWeapon)
+                AddedModuleImpact(newWeapon)
             Else
                 Exit While
             End If
         End While
         ' Tribord
-        ClothesList = New ArrayList
         While Ship.Tribord.item_list.Count < Ship.Tribord.max_module
-            Dim CrewmembersList As New ArrayList
-            For Each tchic As Weapon In WeaponList
+            Dim PossibleWeaponList As New ArrayList
+            For Each weapon As Weapon In WeaponList
                 ' Babord and Tribord pass the same flags, so both broadsides draw from the same
                 ' candidates.
-                If CanAddThisWeapon(tchic, True, False, False, False) = True Then
-                    CrewmembersList.Add(tchic)
+                If CanAddThisWeapon(weapon, True, False, False, False) = True Then
+                    PossibleWeaponList.Add(weapon)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
-                Dim newTchic3 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
-                newTchic3.Position = "Tribord"
-                Ship.Tribord.item_list.Add(newTchic3)
-                AddedModuleImpact(newTchic3)
+            If PossibleWeaponList.Count > 0 Then
+                Dim newWeapon As Weapon = PossibleWeaponList.Item(rnd.Next(0, PossibleWeaponList.Count)).getClone()
+                newWeapon.Position = "Tribord"
+                Ship.Tribord.item_list.Add(newWeapon)
+                AddedModuleImpact(newWeapon)
             Else
                 Exit While
             End If
         End While
         ' Carène
-        ClothesList = New ArrayList
         While Ship.Carene.item_list.Count < Ship.Carene.max_module
-            Dim CrewmembersList As New ArrayList
-            For Each tchic As Weapon In WeaponList
-                If CanAddThisWeapon(tchic, False, False, True, True) = True Then
-                    CrewmembersList.Add(tchic)
+            Dim PossibleWeaponList As New ArrayList
+            For Each weapon As Weapon In WeaponList
+                If CanAddThisWeapon(weapon, False, False, True, True) = True Then
+                    PossibleWeaponList.Add(weapon)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
-                Dim newTchic4 As Weapon = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count)).getClone()
-                newTchic4.Position = "Carène"
-                Ship.Carene.item_list.Add(newTchic4)
-                AddedModuleImpact(newTchic4)
+            If PossibleWeaponList.Count > 0 Then
+                Dim newWeapon As Weapon = PossibleWeaponList.Item(rnd.Next(0, PossibleWeaponList.Count)).getClone()
+                newWeapon.Position = "Carène"
+                Ship.Carene.item_list.Add(newWeapon)
+                AddedModuleImpact(newWeapon)
             Else
                 Exit While
             End If
@@ -122,29 +116,26 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TakeModules()
         Dim rnd As New Random
-        Dim i As Integer = 0
         While True
-            i = i + 1
-
-            Dim CrewmembersList As New ArrayList
+            Dim PossibleModuleList As New ArrayList
             ' On stocke tout ceux qu'on peut prendre à la fois (pour avoir les préréqu ivalables)
-            For Each tchic As ShipModule In ModuleList
-                If CanAddThisModuleInternal(tchic) = True Then
-                    CrewmembersList.Add(tchic)
+            For Each candidate As ShipModule In ModuleList
+                If CanAddThisModuleInternal(candidate) = True Then
+                    PossibleModuleList.Add(candidate)
                 End If
             Next
             ' On choisit aléatoirement et on ajoute au vaisseau
-            If CrewmembersList.Count > 0 Then
+            If PossibleModuleList.Count > 0 Then
                 ' All acceptable modules are gathered before drawing, so each eligible module has
                 ' an equal chance on every pass.
-                Dim newtchic = CrewmembersList.Item(rnd.Next(0, CrewmembersList.Count))
-                Ship.internalModule.Add(newtchic)
+                Dim newModule = PossibleModuleList.Item(rnd.Next(0, PossibleModuleList.Count))
+                Ship.internalModule.Add(newModule)
                 ' On prend en compte les points/energie supplémentaires
-                AddedModuleImpact(newtchic)
+                AddedModuleImpact(newModule)
 
                 ' Each Proue weapon's impact is reversed before the list is cleared, because
                 ' clearing first would leave nothing to reverse.
-                If newtchic.RemovesProueWeapon Then
+                If newModule.RemovesProueWeapon Then
                     For Each element In Ship.Proue.item_list
                         RemovedModuleImpact(element)
                     Next
@@ -180,22 +171,22 @@ Partial Public Class Form1
             If ListTemp.Count() < 1 Then
                 Exit While
             Else
-                Dim newTchic = ListTemp.Item(rnd.Next(0, ListTemp.Count))
-                AddedModuleImpact(newTchic)
+                Dim newModule = ListTemp.Item(rnd.Next(0, ListTemp.Count))
+                AddedModuleImpact(newModule)
 
                 ' A generator, atmosphere system or passerelle replaces the ship's single
                 ' ShipGenerator_Plasma, ShipAtmoGen or ShipPasserelle slot instead of joining
                 ' internalModule. Only the other kinds are appended.
-                If newTchic.isGenerator Then
-                    Ship.ShipGenerator_Plasma = newTchic
+                If newModule.isGenerator Then
+                    Ship.ShipGenerator_Plasma = newModule
                 Else
-                    If newTchic.isAtmoSyst Then
-                        Ship.ShipAtmoGen = newTchic
+                    If newModule.isAtmoSyst Then
+                        Ship.ShipAtmoGen = newModule
                     Else
-                        If newTchic.isPasserelle Then
-                            Ship.ShipPasserelle = newTchic
+                        If newModule.isPasserelle Then
+                            Ship.ShipPasserelle = newModule
                         Else
-                            Ship.internalModule.Add(newTchic)
+                            Ship.internalModule.Add(newModule)
                         End If
                     End If
                 End If
@@ -224,42 +215,42 @@ Partial Public Class Form1
             If ListTemp.Count() < 1 Then
                 Exit While
             Else
-                Dim newTchic = ListTemp.Item(rnd.Next(0, ListTemp.Count))
-                AddedModuleImpact(newTchic)
+                Dim newModule = ListTemp.Item(rnd.Next(0, ListTemp.Count))
+                AddedModuleImpact(newModule)
 
-                If newTchic.isGenerator Then
-                    Ship.ShipGenerator_Plasma = newTchic
+                If newModule.isGenerator Then
+                    Ship.ShipGenerator_Plasma = newModule
                 Else
-                    If newTchic.isAtmoSyst Then
-                        Ship.ShipAtmoGen = newTchic
+                    If newModule.isAtmoSyst Then
+                        Ship.ShipAtmoGen = newModule
                     Else
-                        If newTchic.isPasserelle Then
-                            Ship.ShipPasserelle = newTchic
+                        If newModule.isPasserelle Then
+                            Ship.ShipPasserelle = newModule
                         Else
-                            If newTchic.isWeapon Then
+                            If newModule.isWeapon Then
                                 ' A xenotech weapon goes to the first mount with room, tried in
                                 ' the order Proue, Carene, Dorsal, Babord, Tribord.
                                 If Ship.Proue.item_list.Count < Ship.Proue.max_module Then
-                                    Ship.Proue.item_list.Add(newTchic)
+                                    Ship.Proue.item_list.Add(newModule)
                                 Else
                                     If Ship.Carene.item_list.Count < Ship.Carene.max_module Then
-                                        Ship.Carene.item_list.Add(newTchic)
+                                        Ship.Carene.item_list.Add(newModule)
                                     Else
                                         If Ship.Dorsal.item_list.Count < Ship.Dorsal.max_module Then
-                                            Ship.Dorsal.item_list.Add(newTchic)
+                                            Ship.Dorsal.item_list.Add(newModule)
                                         Else
                                             If Ship.Babord.item_list.Count < Ship.Babord.max_module Then
-                                                Ship.Babord.item_list.Add(newTchic)
+                                                Ship.Babord.item_list.Add(newModule)
                                             Else
                                                 If Ship.Tribord.item_list.Count < Ship.Tribord.max_module Then
-                                                    Ship.Tribord.item_list.Add(newTchic)
+                                                    Ship.Tribord.item_list.Add(newModule)
                                                 End If
                                             End If
                                         End If
                                     End If
                                 End If
                             Else
-                                Ship.internalModule.Add(newTchic)
+                                Ship.internalModule.Add(newModule)
                             End If
 
                         End If
