@@ -132,8 +132,8 @@ Public Class Torpedo_Manager
         End Select
         Return 0
     End Function
-    Private Function TermPenFromHead(TorpSystByName)
-        Select Case TorpSystByName
+    Private Function TermPenFromHead(TorpHeadByName)
+        Select Case TorpHeadByName
             Case "Plasma"
                 Return 3
             Case "Boarding"
@@ -147,8 +147,8 @@ Public Class Torpedo_Manager
         End Select
         Return 0
     End Function
-    Private Function FlatDmgFromHead(TorpSystByName)
-        Select Case TorpSystByName
+    Private Function FlatDmgFromHead(TorpHeadByName)
+        Select Case TorpHeadByName
             Case "Plasma"
                 Return 14
             Case "Boarding"
@@ -162,13 +162,13 @@ Public Class Torpedo_Manager
         End Select
         Return 0
     End Function
-    Public Sub DmgTorpedoes(AffectedTorp)
+    Public Sub DmgTorpedoes(ShotDownTorp)
         Dim WhenAim = Now
         Dim AimedTorp = Me.ListBox1.SelectedItem
-        Dim RemainingTorpDMG
+        Dim SurvivingTorp
         ' Split(" ")(1) is "xN"; the shot-down count is subtracted from N.
-        RemainingTorpDMG = Int32.Parse(AimedTorp.Split(" ")(1).Split("x")(1)) - AffectedTorp
-        If RemainingTorpDMG <= 0 Then
+        SurvivingTorp = Int32.Parse(AimedTorp.Split(" ")(1).Split("x")(1)) - ShotDownTorp
+        If SurvivingTorp <= 0 Then
             WeaponUtility.ListBox2.Items.Add(WhenAim.Hour & ":" & WhenAim.Minute & ": Torpilles détruites avant impact")
             Me.ListBox1.Items.RemoveAt(Me.ListBox1.SelectedIndex)
             Exit Sub
@@ -191,16 +191,16 @@ Public Class Torpedo_Manager
             ' One hit per whole degree plus one, capped at surviving torpedoes: 2.3 gives 3 hits.
             Dim TorpToRoll = Math.Floor(AimRoll + 1)
 
-            If TorpToRoll > RemainingTorpDMG Then
-                TorpToRoll = RemainingTorpDMG
+            If TorpToRoll > SurvivingTorp Then
+                TorpToRoll = SurvivingTorp
             End If
 
             Dim PointerTorp = 0
             Dim Penetration = TermPenFromHead(TorpTypeByName)
             While PointerTorp < TorpToRoll
                 Dim dmg1 = Rng.Next(1, 11)
-                Dim NumericDodge = Rng.Next(1, 11)
-                WeaponUtility.ListBox2.Items.Add("=> Touche " & PointerTorp + 1 & ": " & dmg1 & " + " & NumericDodge & " (+" & FlatDmgFromHead(TorpTypeByName) & ")")
+                Dim dmg2 = Rng.Next(1, 11)
+                WeaponUtility.ListBox2.Items.Add("=> Touche " & PointerTorp + 1 & ": " & dmg1 & " + " & dmg2 & " (+" & FlatDmgFromHead(TorpTypeByName) & ")")
                 Dim ReRollDamage As Boolean
                 ReRollDamage = False
                 ' Each d10 below the head's penetration is rerolled once and the new value kept
@@ -210,16 +210,16 @@ Public Class Torpedo_Manager
                     WeaponUtility.ListBox2.Items.Add("=> Relance " & dmg1)
                     ReRollDamage = True
                 End If
-                If NumericDodge < Penetration Then
-                    NumericDodge = Rng.Next(1, 11)
-                    WeaponUtility.ListBox2.Items.Add("=> Relance " & NumericDodge)
+                If dmg2 < Penetration Then
+                    dmg2 = Rng.Next(1, 11)
+                    WeaponUtility.ListBox2.Items.Add("=> Relance " & dmg2)
                     ReRollDamage = True
                 End If
                 If ReRollDamage = True Then
-                    WeaponUtility.ListBox2.Items.Add("==> Relancée " & PointerTorp + 1 & ": " & dmg1 & " + " & NumericDodge)
+                    WeaponUtility.ListBox2.Items.Add("==> Relancée " & PointerTorp + 1 & ": " & dmg1 & " + " & dmg2)
                     ReRollDamage = True
                 End If
-                WeaponUtility.ListBox2.Items.Add("===> Dommages : " & dmg1 + NumericDodge + FlatDmgFromHead(TorpTypeByName))
+                WeaponUtility.ListBox2.Items.Add("===> Dommages : " & dmg1 + dmg2 + FlatDmgFromHead(TorpTypeByName))
                 PointerTorp = PointerTorp + 1
             End While
         Else
@@ -241,22 +241,21 @@ Public Class Torpedo_Manager
             Me.NumericUpDown1.Value = MaxTorpedoes
             RemainingTorpedoes = MaxTorpedoes
         End If
-        Dim IterateTorp = 0
         Dim TravelingTorp As New ArrayList
         For Each ListTorp In ListBox1.Items
             ' Split("(")(3) is "K/MT)", the turns travelled over the guidance range.
-            Dim TorpAndDmg = ListTorp.Split("(")(3).split("T")(0)
-            Dim DmgTot = TorpAndDmg.Split("/")(1)
-            Dim DmgOK = TorpAndDmg.Split("/")(0)
-            Dim NewDmg As Object
-            NewDmg = DmgOK + 1
+            Dim TravelCounter = ListTorp.Split("(")(3).split("T")(0)
+            Dim MaxTurns = TravelCounter.Split("/")(1)
+            Dim TurnsTravelled = TravelCounter.Split("/")(0)
+            Dim NewTurns As Object
+            NewTurns = TurnsTravelled + 1
             ' String halves convert to numbers; a salvo stays while K+1 ≤ M, so range 6 lasts six
             ' turns, Short-Burn two, and an unknown guidance (range 0) drops at the first turn
             ' end.
-            If NewDmg < DmgTot + 1 Then
+            If NewTurns < MaxTurns + 1 Then
                 ' Rebuilds the item with only the counter changed, keeping the shape DmgTorpedoes
                 ' parses.
-                TravelingTorp.Add(ListTorp.Split("(")(0) & "(" & ListTorp.Split("(")(1) & "(" & ListTorp.Split("(")(2) & "(" & NewDmg & "/" & DmgTot & "T)")
+                TravelingTorp.Add(ListTorp.Split("(")(0) & "(" & ListTorp.Split("(")(1) & "(" & ListTorp.Split("(")(2) & "(" & NewTurns & "/" & MaxTurns & "T)")
             End If
         Next
         ListBox1.Items.Clear()
