@@ -9,13 +9,13 @@ Public Class WeaponUtility
         Dim IsSuccess As Boolean
         Dim r As New Random()
         Dim Score = r.Next(1, 101)
-        Dim Range = 20 + (Form1.Ship.EquipageQuality * 10)
+        Dim AimScore = 20 + (Form1.Ship.EquipageQuality * 10)
         If TireurSpecific.Checked Then
-            Range = Convert.ToInt32(TireurSpe.Value)
+            AimScore = TireurSpe.Value
         End If
-        ' Degrees of success on a d100 roll. Example: Range 40 + modifier 5 - roll 32 = 13, so
+        ' Degrees of success on a d100 roll. Example: AimScore 40 + modifier 5 - roll 32 = 13, so
         ' Delta 1.3; a negative Delta is a failure.
-        Dim Delta = ((Range + Modificator.Value - Score) / 10)
+        Dim Delta = ((AimScore + Modificator.Value - Score) / 10)
         ' The -2 degrees is the -20 malus that Label3 announces for this weapon.
         If Firing.isNovaCannon Then Delta = Delta - 2
         'listbox 2 add results
@@ -24,7 +24,7 @@ Public Class WeaponUtility
         If Firing.IsLanceSid Then
             ' Lances get one hit plus one per three whole degrees, capped at Strength. Example:
             ' Delta 7.4 gives 1 + 2 = 3 hits.
-            TotalTouche = Convert.ToInt32(1 + (Math.Floor(Delta / 3)))
+            TotalTouche = 1 + Math.Floor(Delta / 3)
             If TotalTouche > Firing.Strength Then
                 TotalTouche = Firing.Strength
             End If
@@ -34,7 +34,7 @@ Public Class WeaponUtility
         Else
             ' One hit plus one per whole degree, capped at Strength. Example: Delta 1.3 gives 2
             ' hits.
-            TotalTouche = Convert.ToInt32(1 + (Math.Floor(Delta)))
+            TotalTouche = 1 + Math.Floor(Delta)
             If TotalTouche > Firing.Strength Then
                 TotalTouche = Firing.Strength
             End If
@@ -81,13 +81,13 @@ Public Class WeaponUtility
                     Else
                         'Calcul
                         Dim strs() As String = Split(Firing.FirePower, "d")
-                        Dim nb1 As String = strs(0)
-                        Dim nb2 As String = strs(1).Split("+")(0)
+                        Dim NbDice As String = strs(0)
+                        Dim NbFaces As String = strs(1).Split("+")(0)
                         Dim pPlus As String = strs(1).Split("+")(1)
                         Dim ListTouche As New ArrayList()
                         Dim dPower As Integer = 0
-                        For z As Integer = 1 To nb1
-                            Dim pTouche As Integer = r.Next(1, nb2 + 1)
+                        For z As Integer = 1 To NbDice
+                            Dim pTouche As Integer = r.Next(1, NbFaces + 1)
                             ListTouche.Add(pTouche)
                             dPower += pTouche
                         Next
@@ -144,7 +144,6 @@ Public Class WeaponUtility
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim fDateTime As Date = Now()
         Dim Firing = ListBox1.SelectedItem
         If Firing.isNovaCannon Then
             Label3.Visible = True
@@ -155,10 +154,9 @@ Public Class WeaponUtility
     End Sub
 
     Sub DrawCritic()
-        Dim r As Random = CriticRandom
         Dim toPrint = ""
         ' Rolls 1 to 5, so Case Else only covers 5.
-        Select Case r.Next(1, 6)
+        Select Case CriticRandom.Next(1, 6)
             Case 1
                 toPrint = "(1) Brèche"
             Case 2
