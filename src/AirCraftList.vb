@@ -19,7 +19,7 @@ Public Class AirCraftList
     Public Sub Update_Qte()
 
         ' Update Quantité
-        Label1.Text = "Vaisseaux disponibles pour l'envoi (" & CStr(ReadyShip.Items.Count) & "/" & LaunchBayStrength & ")"
+        Label1.Text = "Vaisseaux disponibles pour l'envoi (" & ReadyShip.Items.Count & "/" & LaunchBayStrength & ")"
         ' Only a warning: a count equal to the strength stays black, one over turns crimson. Moves
         ' are never blocked. Example: 3 ready with strength 2 shows "(3/2)" in crimson.
         If ReadyShip.Items.Count > LaunchBayStrength Then
@@ -247,8 +247,8 @@ Public Class AirCraftList
         ' Repairs act only on the hangar list, not on ready or wing craft.
         If ShipSouteList.SelectedIndex = -1 Then Exit Sub
 
-        Dim item__ As Aircraft = ShipSouteList.SelectedItem
-        item__.repairAll()
+        Dim craft As Aircraft = ShipSouteList.SelectedItem
+        craft.repairAll()
 
     End Sub
 
@@ -256,8 +256,8 @@ Public Class AirCraftList
 
         If ShipSouteList.SelectedIndex = -1 Then Exit Sub
 
-        Dim item__ As Aircraft = ShipSouteList.SelectedItem
-        item__.repairOne()
+        Dim craft As Aircraft = ShipSouteList.SelectedItem
+        craft.repairOne()
 
     End Sub
 

@@ -8,8 +8,8 @@ Public Class WingEncapsuler
     ''' <summary>
     ''' Hands itself to the WingManagement form through link.
     ''' </summary>
-    Public Sub New(ByVal int As Integer, ByVal w As WingManagement)
-        id = int
+    Public Sub New(ByVal newId As Integer, ByVal w As WingManagement)
+        id = newId
         wm = w
         wm.link(Me)
     End Sub

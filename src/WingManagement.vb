@@ -10,11 +10,11 @@ Public Class WingManagement
     '=====================================================================================================================================
 
     Private Sub Wing_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Chr(13) & Chr(10) splits each caption over two lines; these captions replace the
-        ' designer text at load.
-        Button3.Text = "Opération de Combat" & Chr(13) & Chr(10) & "(Battlefleet Koronus p12)"
-        Button4.Text = "Opération de Bombardement" & Chr(13) & Chr(10) & "(Battlefleet Koronus p13)"
-        Button6.Text = "Opération d'Assault" & Chr(13) & Chr(10) & "(Battlefleet Koronus p14)"
+        ' vbCrLf splits each caption over two lines; these captions replace the designer text
+        ' at load.
+        Button3.Text = "Opération de Combat" & vbCrLf & "(Battlefleet Koronus p12)"
+        Button4.Text = "Opération de Bombardement" & vbCrLf & "(Battlefleet Koronus p13)"
+        Button6.Text = "Opération d'Assault" & vbCrLf & "(Battlefleet Koronus p14)"
 
         ' Disabled until the first Timer1 tick enables each one according to the craft in the
         ' wing.
@@ -63,7 +63,7 @@ Public Class WingManagement
         Dim leaderValue As Integer = 0
         Dim nbdefighter As Integer = 0
         Dim nbdebomber As Integer = 0
-        Dim odd As Boolean = 0
+        Dim odd As Boolean = False
         ' Each fighter after the first adds 5. Bombers after the first alternate +5 and +10, so 3
         ' bombers give 0 + 5 + 10 = 15.
         For Each item As Aircraft In ListBox1.Items
@@ -102,7 +102,7 @@ Public Class WingManagement
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ListBox1.SelectedIndex = -1 Then
-            MsgBox("Aucun vaisseau sélectionné", 0, )
+            MsgBox("Aucun vaisseau sélectionné")
         Else
             Dim actualSelect = ListBox1.SelectedItem
             ' The craft moves to ReadyShip and becomes its selected entry.
@@ -135,7 +135,7 @@ Public Class WingManagement
         Dim leaderValue As Integer = 0
         Dim nbdefighter As Integer = 0
         Dim nbdebomber As Integer = 0
-        Dim odd As Boolean = 0
+        Dim odd As Boolean = False
         For Each item As Aircraft In ListBox1.Items
             ' Only bombers count here, each after the first adding a flat 5.
             If item.Bomber = True Then
@@ -188,7 +188,7 @@ Public Class WingManagement
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If (ListBox1.SelectedIndex = -1) Then
-            MsgBox("Aucun vaisseau sélectionné", 0, )
+            MsgBox("Aucun vaisseau sélectionné")
             Exit Sub
         End If
         Dim selectedItem As Aircraft = ListBox1.SelectedItem
@@ -275,7 +275,7 @@ Public Class WingManagement
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         If (ListBox1.SelectedIndex = -1) Then
-            MsgBox("Aucune escouade sélectionné", 0, )
+            MsgBox("Aucune escouade sélectionné")
             Exit Sub
         End If
         Dim selectedItem As Aircraft = ListBox1.SelectedItem
